@@ -84,10 +84,10 @@ Public Class frmMain
 
     Private Sub OpenPrice()
         ofd.Filter = "Файлы Exel (*.xls)|*.xls"
-        If txtFilePrice.Text = "" Then ofd.FileName = "*.xls" Else : ofd.FileName = txtFilePrice.Text
+        If txtFilePrice.Text = "" Then ofd.FileName = "*.xls" Else ofd.FileName = txtFilePrice.Text
         ' Cancelling the dialog clears the chosen price list, which blocks generation until a new
         ' one is picked.
-        If ofd.ShowDialog() = DialogResult.OK Then txtFilePrice.Text = ofd.FileName Else : txtFilePrice.Text = ""
+        If ofd.ShowDialog() = DialogResult.OK Then txtFilePrice.Text = ofd.FileName Else txtFilePrice.Text = ""
     End Sub
 
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
@@ -295,7 +295,10 @@ Public Class frmMain
                 End Try
             End If
             ' Opens the output folder in the shell.
-            Process.Start(path) 'открыть папку с файлами
+            Try
+                Process.Start(path) 'открыть папку с файлами
+            Catch ex As Exception
+            End Try
             Me.Cursor = Cursors.Default
         End If
         Me.Cursor = Cursors.Default
@@ -387,7 +390,7 @@ Public Class frmMain
                 path = path1 & "\default.txt" 'открываем стандартный файл шаблона 
                 CreateTemplateFile(path)
                 txtTemplateFiles.Text = path
-                If IO.File.Exists(path) Then sr = IO.File.OpenText(path) Else : txtTemplateFiles.Text = "" : Exit Sub
+                If IO.File.Exists(path) Then sr = IO.File.OpenText(path) Else txtTemplateFiles.Text = "" : Exit Sub
             End If
             TemplateFileStr = sr.ReadToEnd() 'переменная для текста шаблона
             sr.Close()
@@ -450,9 +453,9 @@ Public Class frmMain
 
     Private Sub lnkTemplateFile_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkTemplateFile.LinkClicked
         ofd.Filter = "Текстовые файлы (*.txt)|*.txt"
-        If txtTemplateFiles.Text = "" Then ofd.FileName = Application.StartupPath & "\Шаблоны\default.txt" Else : ofd.FileName = txtTemplateFiles.Text
+        If txtTemplateFiles.Text = "" Then ofd.FileName = Application.StartupPath & "\Шаблоны\default.txt" Else ofd.FileName = txtTemplateFiles.Text
         ' Cancelling clears the path. The TextChanged handler then falls back to default.txt.
-        If ofd.ShowDialog() = DialogResult.OK Then txtTemplateFiles.Text = ofd.FileName Else : txtTemplateFiles.Text = ""
+        If ofd.ShowDialog() = DialogResult.OK Then txtTemplateFiles.Text = ofd.FileName Else txtTemplateFiles.Text = ""
     End Sub
 
     Private Sub lnkFont_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkFont.LinkClicked
