@@ -27,7 +27,10 @@ Public Class frmAbout
     End Sub
 
     Private Sub cmdBuy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBuy.Click
-        System.Diagnostics.Process.Start("http://guestbook.devgroup.example/")
+        Try
+            System.Diagnostics.Process.Start("http://guestbook.devgroup.example/")
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub lnkName_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
@@ -35,7 +38,10 @@ Public Class frmAbout
     End Sub
 
     Private Sub lnkAutor_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkAutor.LinkClicked
-        System.Diagnostics.Process.Start("http://devgroup.example/")
+        Try
+            System.Diagnostics.Process.Start("http://devgroup.example/")
+        Catch ex As Exception
+        End Try
     End Sub
 
     ''' <summary>
