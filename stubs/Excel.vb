@@ -68,7 +68,7 @@ Namespace Excel
                 While last > 0 AndAlso Array.TrueForAll(cells(last - 1), Function(value) value Is Nothing)
                     last -= 1
                 End While
-                Return New Range(last, 1, Nothing)
+                Return New Range(last, Nothing)
             End Get
         End Property
 
@@ -89,7 +89,7 @@ Namespace Excel
                 End If
                 Dim value As Object = Nothing
                 If row <= cells.Count AndAlso column <= cells(row - 1).Length Then value = cells(row - 1)(column - 1)
-                Return New Range(1, 1, value)
+                Return New Range(1, value)
             End Get
         End Property
     End Class
@@ -98,24 +98,23 @@ Namespace Excel
     ''' A block of cells: one cell, or the used rows of a sheet.
     ''' </summary>
     Public Class Range
-        Private ReadOnly rowCount, columnCount As Integer
+        Private ReadOnly rowCount As Integer
         Public ReadOnly Value As Object
 
-        Friend Sub New(ByVal rowCount As Integer, ByVal columnCount As Integer, ByVal value As Object)
+        Friend Sub New(ByVal rowCount As Integer, ByVal value As Object)
             Me.rowCount = rowCount
-            Me.columnCount = columnCount
             Me.Value = value
         End Sub
 
         Public ReadOnly Property Rows() As Range
             Get
-                Return New Range(rowCount, 1, Nothing)
+                Return New Range(rowCount, Nothing)
             End Get
         End Property
 
         Public ReadOnly Property Count() As Integer
             Get
-                Return rowCount * columnCount
+                Return rowCount
             End Get
         End Property
     End Class
