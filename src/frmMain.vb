@@ -18,6 +18,7 @@ Public Class frmMain
     Private stopProc As Boolean
     Private TemplateFileStr As String
     Private isLoad As Boolean
+    Private closeAfterRun As Boolean
     Private Sub cmdFileCreate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFileCreate.Click
         If txtFilePrice.Text <> "" Then
             MakeFiles()
@@ -57,6 +58,8 @@ Public Class frmMain
     ''' next start.
     ''' </summary>
     Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        ' Closing during a run stops the run first; MakeFiles closes the form once the run has ended.
+        If cmdFileCreate.Enabled = False Then stopProc = True : closeAfterRun = True : e.Cancel = True : Exit Sub
         SaveFilePrice(txtFilePrice.Text)
         SaveTemplateFile(txtTemplateFiles.Text)
         SaveFont(txtFont.Text)
@@ -114,192 +117,205 @@ Public Class frmMain
         If IO.File.Exists(txtFilePrice.Text) Then 'файл с прайс-листом
             cmdStop.Focus()
             Me.Cursor = Cursors.WaitCursor
+            ' Kept off until the run ends, so a click let through by DoEvents below cannot start
+            ' a second run inside this one.
+            cmdFileCreate.Enabled = False
             stopProc = False
-            d = DateTimePicker1.Value.ToLongDateString.ToString
-            path = Application.StartupPath & "\Ценники\" & d 'папка с ценниками
-            ' Each run wipes the folder for this date, so earlier tags printed for the same date
-            ' are lost.
-            If IO.Directory.Exists(path) Then IO.Directory.Delete(path, True) 'если папка существует, удаляем , потом заново создаём
-            IO.Directory.CreateDirectory(path)
-            Dim fontName As String = txtFont.Text 'шрифт ценника
-            If fontName = "" Then fontName = "Comic Sans MS"
-            Dim i, j, rows, col, cow, all, LastCol, LastRow, Width2, StartCount, EndCount As Integer
-            'i - количество листов(файлов)
-            'j - строка
-            'rows - строк в таблице каркаса
-            'col - колонок в таблице каркаса
-            'cow - всего ценников на листе(в файле)
-            'all - всего ценников в прайсе
-            'LastCol - процент ширины колонки
-            'LastRow - индекс последней строки
-            'Width2 - ширина таблицы, в которую вставляются ценники
-            'StartCount - читать прайс начиная со строки
-            'EndCount - заканчивая строкой 
-            col = CInt(txtCol.Text) 'сколько колонок таблице каркаса
-            ' col and rows must be at least 1. The LostFocus handlers turn non-numeric text into
-            ' 0.
-            rows = CInt(txtRows.Text) 'сколько строк в таблице каркаса
-            cow = col * rows 'ценников на листе
-            ' Integer percentage per grid column, e.g. col = 3 gives 33%.
-            LastCol = 100 \ col 'процент на колонку для таблицы
-            Width2 = txtWidth.Text 'ширина таблицы
-            StartCount = CInt(txtStartCount.Value) 'читать прайс-лист, начиная со строки 
-            EndCount = CInt(txtMaxCount.Value) 'до строки 
-            ' ActiveSheet is whichever sheet the workbook opens on, so only that sheet is read.
-            objExel = New Excel.Application
-            objExel.Workbooks.Open(txtFilePrice.Text)
-            objSheet = objExel.ActiveSheet
-            LastRow = objSheet.UsedRange.Rows.Count 'количество заполненных строк в прайсе
-            If EndCount > LastRow Or EndCount = 0 Then EndCount = LastRow 'если 0 или больше всего строк в прайсе, до последней строки
-            ' Together with count + StartCount below, this shifts the range down one row. Example:
-            ' 50 used rows and both bounds 0 give StartCount = 1 and EndCount = 49, so all = 49
-            ' and rows 2 to 50 are read.
-            EndCount = EndCount - 1
-            If StartCount = 0 Then StartCount = 1 'если стартовая строка - 0 , то ставим 1
-            all = EndCount - StartCount + 1 'всего ценников в прайсе
-            i = all \ cow 'количество листов(файлов)
-            ' Rounds the page count up. Example: all = 23 and cow = 10 give 3 pages.
-            If (all / cow) > i Then i = i + 1
-            ' Equals all - 1. Padding cells also step the bar, and ProgressBar stops at Maximum.
-            prgTest.Maximum = EndCount - StartCount
-            For page As Integer = 1 To i
-                ' The stop flag is checked per page, per row and per cell. A stopped page still
-                ' gets its closing tags and is closed.
-                If stopProc = True Then Exit For 'стоп после формирования файла
-                ' The last page only gets as many grid rows as its remaining tags need. Example: 3
-                ' tags left with col = 2 gives 2 rows.
-                If page = i Then
-                    Dim lastCow As Integer = all - (page - 1) * cow 'на последнем листе, пересчитывем ценников
-                    rows = lastCow \ col 'строк на последнем листе
-                    If rows < lastCow / col Then rows = rows + 1
-                End If
-                Dim str As String = path & "\" & page & ".htm" 'имя файла
-                Dim strHtmlFile As IO.StreamWriter = IO.File.CreateText(str) 'файл
-                With strHtmlFile
-                    .WriteLine("<html><head>")
-                    .WriteLine("<meta http-equiv='Content-Type' content='text/html; charset=utf-8'>")
-                    .WriteLine("<meta http-equiv='Content-Language' content='ru'>")
-                    .WriteLine("<title>ЦЕННИКИ</title></head>")
-                    .WriteLine("<body style='font-family: " & fontName & "; text-align: center'>")
-                    .WriteLine("<table border='1' width='" & Width2 & "' cellpadding='2' cellspacing='0' style='border-collapse: collapse; '>")
-                    For j = 1 To rows
-                        If stopProc = True Then Exit For 'прервать процесс
-                        .WriteLine("<tr>")
-                        For m As Integer = 1 To col
-                            ' Lets the Stop button click run while this loop holds the UI thread.
-                            Application.DoEvents()
+            Try
+                d = DateTimePicker1.Value.ToLongDateString.ToString
+                path = Application.StartupPath & "\Ценники\" & d 'папка с ценниками
+                ' Each run wipes the folder for this date, so earlier tags printed for the same date
+                ' are lost.
+                If IO.Directory.Exists(path) Then IO.Directory.Delete(path, True) 'если папка существует, удаляем , потом заново создаём
+                IO.Directory.CreateDirectory(path)
+                Dim fontName As String = txtFont.Text 'шрифт ценника
+                If fontName = "" Then fontName = "Comic Sans MS"
+                Dim i, j, rows, col, cow, all, LastCol, LastRow, Width2, StartCount, EndCount As Integer
+                'i - количество листов(файлов)
+                'j - строка
+                'rows - строк в таблице каркаса
+                'col - колонок в таблице каркаса
+                'cow - всего ценников на листе(в файле)
+                'all - всего ценников в прайсе
+                'LastCol - процент ширины колонки
+                'LastRow - индекс последней строки
+                'Width2 - ширина таблицы, в которую вставляются ценники
+                'StartCount - читать прайс начиная со строки
+                'EndCount - заканчивая строкой 
+                col = CInt(txtCol.Text) 'сколько колонок таблице каркаса
+                ' The LostFocus handlers turn non-numeric text into 0. A count below 1 is read as 1.
+                If col < 1 Then col = 1
+                rows = CInt(txtRows.Text) 'сколько строк в таблице каркаса
+                If rows < 1 Then rows = 1
+                cow = col * rows 'ценников на листе
+                ' Integer percentage per grid column, e.g. col = 3 gives 33%.
+                LastCol = 100 \ col 'процент на колонку для таблицы
+                Width2 = txtWidth.Text 'ширина таблицы
+                StartCount = CInt(txtStartCount.Value) 'читать прайс-лист, начиная со строки 
+                EndCount = CInt(txtMaxCount.Value) 'до строки 
+                ' ActiveSheet is whichever sheet the workbook opens on, so only that sheet is read.
+                objExel = New Excel.Application
+                objExel.Workbooks.Open(txtFilePrice.Text)
+                objSheet = objExel.ActiveSheet
+                LastRow = objSheet.UsedRange.Rows.Count 'количество заполненных строк в прайсе
+                If EndCount > LastRow Or EndCount = 0 Then EndCount = LastRow 'если 0 или больше всего строк в прайсе, до последней строки
+                ' Together with count + StartCount below, this shifts the range down one row. Example:
+                ' 50 used rows and both bounds 0 give StartCount = 1 and EndCount = 49, so all = 49
+                ' and rows 2 to 50 are read.
+                EndCount = EndCount - 1
+                If StartCount = 0 Then StartCount = 1 'если стартовая строка - 0 , то ставим 1
+                all = EndCount - StartCount + 1 'всего ценников в прайсе
+                i = all \ cow 'количество листов(файлов)
+                ' Rounds the page count up. Example: all = 23 and cow = 10 give 3 pages.
+                If (all / cow) > i Then i = i + 1
+                ' Equals all - 1, or 0 when the start row lies past the last row. Padding cells also
+                ' step the bar, and ProgressBar stops at Maximum.
+                prgTest.Maximum = Math.Max(EndCount - StartCount, 0)
+                For page As Integer = 1 To i
+                    ' The stop flag is checked per page, per row and per cell. A stopped page still
+                    ' gets its closing tags and is closed.
+                    If stopProc = True Then Exit For 'стоп после формирования файла
+                    ' The last page only gets as many grid rows as its remaining tags need. Example: 3
+                    ' tags left with col = 2 gives 2 rows.
+                    If page = i Then
+                        Dim lastCow As Integer = all - (page - 1) * cow 'на последнем листе, пересчитывем ценников
+                        rows = lastCow \ col 'строк на последнем листе
+                        If rows < lastCow / col Then rows = rows + 1
+                    End If
+                    Dim str As String = path & "\" & page & ".htm" 'имя файла
+                    Dim strHtmlFile As IO.StreamWriter = IO.File.CreateText(str) 'файл
+                    With strHtmlFile
+                        .WriteLine("<html><head>")
+                        .WriteLine("<meta http-equiv='Content-Type' content='text/html; charset=utf-8'>")
+                        .WriteLine("<meta http-equiv='Content-Language' content='ru'>")
+                        .WriteLine("<title>ЦЕННИКИ</title></head>")
+                        .WriteLine("<body style='font-family: " & fontName & "; text-align: center'>")
+                        .WriteLine("<table border='1' width='" & Width2 & "' cellpadding='2' cellspacing='0' style='border-collapse: collapse; '>")
+                        For j = 1 To rows
                             If stopProc = True Then Exit For 'прервать процесс
-                            ' count is never reset between pages. It is the running index of the
-                            ' tag across all pages and picks the spreadsheet row.
-                            count = count + 1
-                            .WriteLine("<td width='" & LastCol & "%'>")
-                            prgTest.PerformStep()
-                            ' Cells past the last tag on the final page are written empty to keep
-                            ' the grid rectangular.
-                            If all >= count Then
-                                'поля ценника
-                                Dim strId As String = ""
-                                Dim strProducer As String = ""
-                                Dim strNameProduct As String = ""
-                                Dim strComplete As String = ""
-                                Dim strPrice As String = ""
-                                Dim strCountry As String = ""
-                                Dim tmp As String = ""
-                                ' Any exception while reading the cells or filling this tag leaves
-                                ' the cell empty. The closing </td> below is still written, so the
-                                ' table stays well formed.
-                                Try
-                                    Dim digit As String = "" 'буква колонки
-                                    digit = ПолучитьБукву(txtId.Text)
-                                    ' A digit 1 to 26 is mapped to its column letter. Any other
-                                    ' text is used as the column letter itself, and an empty field
-                                    ' leaves the value blank.
-                                    If digit <> "" Then
-                                        If txtId.Text <> "" Then strId = objSheet.Range(digit & (count + StartCount)).Value 'если это номер
-                                    Else
-                                        If txtId.Text <> "" Then strId = objSheet.Range(txtId.Text & (count + StartCount)).Value 'если это буква
-                                    End If
-                                    digit = ПолучитьБукву(txtProducer.Text)
-                                    If digit <> "" Then
-                                        If txtProducer.Text <> "" Then strProducer = objSheet.Range(digit & (count + StartCount)).Value
-                                    Else
-                                        If txtProducer.Text <> "" Then strProducer = objSheet.Range(txtProducer.Text & (count + StartCount)).Value
-                                    End If
-                                    digit = ПолучитьБукву(txtNameProduct.Text)
-                                    If digit <> "" Then
-                                        If txtNameProduct.Text <> "" Then strNameProduct = objSheet.Range(digit & (count + StartCount)).Value
-                                    Else
-                                        If txtNameProduct.Text <> "" Then strNameProduct = objSheet.Range(txtNameProduct.Text & (count + StartCount)).Value
-                                    End If
-                                    digit = ПолучитьБукву(txtComplete.Text)
-                                    If digit <> "" Then
-                                        If txtComplete.Text <> "" Then strComplete = objSheet.Range(digit & (count + StartCount)).Value
-                                    Else
-                                        If txtComplete.Text <> "" Then strComplete = objSheet.Range(txtComplete.Text & (count + StartCount)).Value
-                                    End If
-                                    digit = ПолучитьБукву(txtPrice.Text)
-                                    If digit <> "" Then
-                                        If txtPrice.Text <> "" Then strPrice = objSheet.Range(digit & (count + StartCount)).Value
-                                    Else
-                                        If txtPrice.Text <> "" Then strPrice = objSheet.Range(txtPrice.Text & (count + StartCount)).Value
-                                    End If
-                                    digit = ПолучитьБукву(txtCountry.Text)
-                                    If digit <> "" Then
-                                        If txtCountry.Text <> "" Then strCountry = objSheet.Range(digit & (count + StartCount)).Value
-                                    Else
-                                        If txtCountry.Text <> "" Then strCountry = objSheet.Range(txtCountry.Text & (count + StartCount)).Value
-                                    End If
-                                    ' String.Replace returns new strings, so TemplateFileStr stays
-                                    ' untouched for the next tag. Every occurrence of each
-                                    ' placeholder is replaced.
-                                    tmp = TemplateFileStr
+                            .WriteLine("<tr>")
+                            For m As Integer = 1 To col
+                                ' Lets the Stop button click run while this loop holds the UI thread.
+                                Application.DoEvents()
+                                If stopProc = True Then Exit For 'прервать процесс
+                                ' count is never reset between pages. It is the running index of the
+                                ' tag across all pages and picks the spreadsheet row.
+                                count = count + 1
+                                .WriteLine("<td width='" & LastCol & "%'>")
+                                prgTest.PerformStep()
+                                ' Cells past the last tag on the final page are written empty to keep
+                                ' the grid rectangular.
+                                If all >= count Then
+                                    'поля ценника
+                                    Dim strId As String = ""
+                                    Dim strProducer As String = ""
+                                    Dim strNameProduct As String = ""
+                                    Dim strComplete As String = ""
+                                    Dim strPrice As String = ""
+                                    Dim strCountry As String = ""
+                                    Dim tmp As String = ""
+                                    ' Any exception while reading the cells or filling this tag leaves
+                                    ' the cell empty. The closing </td> below is still written, so the
+                                    ' table stays well formed.
+                                    Try
+                                        Dim digit As String = "" 'буква колонки
+                                        digit = ПолучитьБукву(txtId.Text)
+                                        ' A digit 1 to 26 is mapped to its column letter. Any other
+                                        ' text is used as the column letter itself, and an empty field
+                                        ' leaves the value blank.
+                                        If digit <> "" Then
+                                            If txtId.Text <> "" Then strId = objSheet.Range(digit & (count + StartCount)).Value 'если это номер
+                                        Else
+                                            If txtId.Text <> "" Then strId = objSheet.Range(txtId.Text & (count + StartCount)).Value 'если это буква
+                                        End If
+                                        digit = ПолучитьБукву(txtProducer.Text)
+                                        If digit <> "" Then
+                                            If txtProducer.Text <> "" Then strProducer = objSheet.Range(digit & (count + StartCount)).Value
+                                        Else
+                                            If txtProducer.Text <> "" Then strProducer = objSheet.Range(txtProducer.Text & (count + StartCount)).Value
+                                        End If
+                                        digit = ПолучитьБукву(txtNameProduct.Text)
+                                        If digit <> "" Then
+                                            If txtNameProduct.Text <> "" Then strNameProduct = objSheet.Range(digit & (count + StartCount)).Value
+                                        Else
+                                            If txtNameProduct.Text <> "" Then strNameProduct = objSheet.Range(txtNameProduct.Text & (count + StartCount)).Value
+                                        End If
+                                        digit = ПолучитьБукву(txtComplete.Text)
+                                        If digit <> "" Then
+                                            If txtComplete.Text <> "" Then strComplete = objSheet.Range(digit & (count + StartCount)).Value
+                                        Else
+                                            If txtComplete.Text <> "" Then strComplete = objSheet.Range(txtComplete.Text & (count + StartCount)).Value
+                                        End If
+                                        digit = ПолучитьБукву(txtPrice.Text)
+                                        If digit <> "" Then
+                                            If txtPrice.Text <> "" Then strPrice = objSheet.Range(digit & (count + StartCount)).Value
+                                        Else
+                                            If txtPrice.Text <> "" Then strPrice = objSheet.Range(txtPrice.Text & (count + StartCount)).Value
+                                        End If
+                                        digit = ПолучитьБукву(txtCountry.Text)
+                                        If digit <> "" Then
+                                            If txtCountry.Text <> "" Then strCountry = objSheet.Range(digit & (count + StartCount)).Value
+                                        Else
+                                            If txtCountry.Text <> "" Then strCountry = objSheet.Range(txtCountry.Text & (count + StartCount)).Value
+                                        End If
+                                        ' String.Replace returns new strings, so TemplateFileStr stays
+                                        ' untouched for the next tag. Every occurrence of each
+                                        ' placeholder is replaced.
+                                        tmp = TemplateFileStr
 
-                                    tmp = tmp.Replace("НазваниеМагазина", txtName.Text)
-                                    tmp = tmp.Replace("ДатаПечати", d)
-                                    tmp = tmp.Replace("АртикулТовара", strId.ToString)
-                                    tmp = tmp.Replace("НаименованиеТовара", String.Concat(strNameProduct, " ", strComplete))
-                                    ' The price cell text gets a fixed ".00 руб." suffix whatever
-                                    ' it already holds.
-                                    tmp = tmp.Replace("ЦенаТовара", String.Concat(strPrice, ".00 руб."))
-                                    ' The maker line is dropped entirely when both maker and
-                                    ' country are empty.
-                                    If strProducer <> "" Or strCountry <> "" Then
-                                        tmp = tmp.Replace("ИзготовительТовара", "Изготовитель: " & strProducer & " " & strCountry)
-                                    Else
-                                        tmp = tmp.Replace("ИзготовительТовара", "")
-                                    End If
+                                        tmp = tmp.Replace("НазваниеМагазина", txtName.Text)
+                                        tmp = tmp.Replace("ДатаПечати", d)
+                                        tmp = tmp.Replace("АртикулТовара", strId)
+                                        tmp = tmp.Replace("НаименованиеТовара", String.Concat(strNameProduct, " ", strComplete))
+                                        ' The price cell text gets a fixed ".00 руб." suffix whatever
+                                        ' it already holds.
+                                        tmp = tmp.Replace("ЦенаТовара", String.Concat(strPrice, ".00 руб."))
+                                        ' The maker line is dropped entirely when both maker and
+                                        ' country are empty.
+                                        If strProducer <> "" Or strCountry <> "" Then
+                                            tmp = tmp.Replace("ИзготовительТовара", "Изготовитель: " & strProducer & " " & strCountry)
+                                        Else
+                                            tmp = tmp.Replace("ИзготовительТовара", "")
+                                        End If
 
-                                    .WriteLine(tmp)
-                                Catch ex As Exception
-                                End Try
-                            End If
-                            .WriteLine("</td>")
+                                        .WriteLine(tmp)
+                                    Catch ex As Exception
+                                    End Try
+                                End If
+                                .WriteLine("</td>")
+                            Next
+                            .WriteLine("</tr>")
                         Next
-                        .WriteLine("</tr>")
-                    Next
-                    .WriteLine("</table>")
-                    .WriteLine("</body></html>")
-                    .Flush()
-                    .Close()
-                End With
-            Next
-            prgTest.Value = 0
-            If Not (objExel Is Nothing) Then 'закрыть Ексель
-                Try
-                    ' Turning alerts off lets Quit close Excel without a save prompt, since the
-                    ' workbook is left unsaved.
-                    objExel.DisplayAlerts = False
-                    objExel.Quit()
-                    objExel = Nothing
-                Catch ex As Exception
-                End Try
-            End If
+                        .WriteLine("</table>")
+                        .WriteLine("</body></html>")
+                        .Flush()
+                        .Close()
+                    End With
+                Next
+            Catch ex As Exception
+                MessageBox.Show("Ошибка! " & ex.Message, "Формирование ценников", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            Finally
+                prgTest.Value = 0
+                If Not (objExel Is Nothing) Then 'закрыть Ексель
+                    Try
+                        ' Turning alerts off lets Quit close Excel without a save prompt, since the
+                        ' workbook is left unsaved.
+                        objExel.DisplayAlerts = False
+                        objExel.Quit()
+                        objExel = Nothing
+                    Catch ex As Exception
+                    End Try
+                End If
+                Me.Cursor = Cursors.Default
+                cmdFileCreate.Enabled = True
+            End Try
             ' Opens the output folder in the shell.
             Try
                 Process.Start(path) 'открыть папку с файлами
             Catch ex As Exception
             End Try
-            Me.Cursor = Cursors.Default
+            If closeAfterRun Then Me.Close()
         End If
         Me.Cursor = Cursors.Default
     End Sub
@@ -372,8 +388,8 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Loads the template text into TemplateFileStr. If the saved path is missing, default.txt is
-    ''' created in the Шаблоны folder and used.
+    ''' Loads the template text into TemplateFileStr. If the saved path is missing, default.txt in the
+    ''' Шаблоны folder is used, and created first if it is missing too.
     ''' </summary>
     Private Sub OpenTemplateFile()
         ' Setting txtTemplateFiles.Text below raises TextChanged. This flag stops that handler
@@ -388,9 +404,9 @@ Public Class frmMain
                 Dim path1 As String = Application.StartupPath & "\Шаблоны"
                 If IO.Directory.Exists(path1) = False Then IO.Directory.CreateDirectory(path1) 'если папка Шаблоны не существует создаем её
                 path = path1 & "\default.txt" 'открываем стандартный файл шаблона 
-                CreateTemplateFile(path)
+                If IO.File.Exists(path) = False Then CreateTemplateFile(path)
                 txtTemplateFiles.Text = path
-                If IO.File.Exists(path) Then sr = IO.File.OpenText(path) Else txtTemplateFiles.Text = "" : Exit Sub
+                If IO.File.Exists(path) Then sr = IO.File.OpenText(path) Else txtTemplateFiles.Text = "" : isLoad = False : Exit Sub
             End If
             TemplateFileStr = sr.ReadToEnd() 'переменная для текста шаблона
             sr.Close()

@@ -44,6 +44,10 @@ Public Class FormTests
             Dim template As String = form.Controls("txtTemplateFiles").Text
             Assert.Equal(Application.StartupPath & "\Шаблоны\default.txt", template)
             Assert.Contains("ЦенаТовара", IO.File.ReadAllText(template))
+            ' The user's own default template stays when the template dialog is cancelled.
+            IO.File.WriteAllText(template, "<b>АртикулТовара</b>")
+            form.Controls("txtTemplateFiles").Text = ""
+            Assert.Equal("<b>АртикулТовара</b>", IO.File.ReadAllText(template))
         End Using
     End Sub
 
@@ -99,35 +103,69 @@ Public Class FormTests
             form.txtRows.Text = "2"
             Dim d As Date = form.DateTimePicker1.Value.ToLongDateString
             Dim folder As String = Application.StartupPath & "\Ценники\" & d
+            ' Clicks Сформировать; a message box it shows is noted and closed.
+            Dim shown As String = Nothing
+            Dim generate = Sub() Answer(AddressOf form.cmdFileCreate.PerformClick, Sub(window) If window IsNot form Then shown = window.Text : window.Close())
             ' Each page as the text of its grid cells.
             Dim pages = Function() Enumerable.Range(1, IO.Directory.GetFiles(folder).Length).Select(Function(page) Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(folder & "\" & page & ".htm"), "<td[^>]*>\s*(.*)\s*</td>").Cast(Of Text.RegularExpressions.Match).Select(Function(cell) cell.Groups(1).Value).ToArray()).ToArray()
 
-            form.cmdFileCreate.PerformClick()
-            ' Four tags a page; the last page gets one grid row, its spare cell empty.
+            generate()
+            ' Four tags a page; the last page gets one grid row, its spare cell empty. Row 4 has no
+            ' article.
             Assert.Equal({New String() {"1001|Чайник 1 шт.|350.00 руб.|Изготовитель: Витязь Россия|Vega Lab Shop", "1002|Кружка 6 шт.|120.00 руб.||Vega Lab Shop",
-                                        "1003|Ложка |45.00 руб.|Изготовитель: Мельхиор |Vega Lab Shop", "1004|Тарелка 12 шт.|99.00 руб.|Изготовитель:  Китай|Vega Lab Shop"},
+                                        "|Ложка |45.00 руб.|Изготовитель: Мельхиор |Vega Lab Shop", "1004|Тарелка 12 шт.|99.00 руб.|Изготовитель:  Китай|Vega Lab Shop"},
                           New String() {"1005|Вилка 4 шт.|60.00 руб.|Изготовитель: Нева Россия|Vega Lab Shop", ""}}, pages())
 
-            ' Rows from 2 to 4: with row 1 the header, the price list's rows 3 and 4.
+            ' Rows from 2 to 4: with row 1 the header, the price list's rows 3 and 4; 0 columns are
+            ' read as 1.
             form.txtStartCount.Value = 2
             form.txtMaxCount.Value = 4
-            form.cmdFileCreate.PerformClick()
-            Assert.Equal({New String() {"1002|Кружка 6 шт.|120.00 руб.||Vega Lab Shop", "1003|Ложка |45.00 руб.|Изготовитель: Мельхиор |Vega Lab Shop"}}, pages())
+            form.txtCol.Text = "0"
+            generate()
+            Assert.Equal({New String() {"1002|Кружка 6 шт.|120.00 руб.||Vega Lab Shop", "|Ложка |45.00 руб.|Изготовитель: Мельхиор |Vega Lab Shop"}}, pages())
             Assert.True(form.Visible)
+
+            ' A start past the last row writes no page.
+            form.txtStartCount.Value = 9
+            generate()
+            Assert.Empty(pages())
+            Assert.Null(shown)
+
+            ' During a run another click starts nothing, and closing the form stops the run and then
+            ' closes it.
+            Dim clicks As Integer
+            AddHandler form.cmdFileCreate.Click, Sub() clicks += 1
+            form.txtStartCount.Value = 2
+            form.BeginInvoke(New Action(Sub()
+                                            form.cmdFileCreate.PerformClick()
+                                            form.Close()
+                                        End Sub))
+            form.cmdFileCreate.PerformClick()
+            Assert.Equal(1, clicks)
+            Assert.Equal({New String() {}}, pages())
+            Assert.True(form.IsDisposed)
         End Using
     End Sub
 
     <Fact>
-    Public Sub GenerateWithoutAPriceListShowsItsErrorAndWritesNothing()
+    Public Sub GenerateWithoutAReadablePriceListShowsAnError()
         Dim caption As String = Nothing
         Using form As New frmMain
             form.Show()
-            Assert.True(Answer(AddressOf form.cmdFileCreate.PerformClick,
-                               Sub(window)
-                                   If window IsNot form Then caption = window.Text : window.Close()
-                               End Sub))
+            Dim answerError As Action(Of Form) = Sub(window)
+                                                     If window IsNot form Then caption = window.Text : window.Close()
+                                                 End Sub
+            Assert.True(Answer(AddressOf form.cmdFileCreate.PerformClick, answerError))
+            Assert.Equal("Формирование ценников", caption)
+            Assert.Empty(IO.Directory.GetFileSystemEntries(Application.StartupPath & "\Ценники"))
+
+            ' A price list that is no workbook.
+            caption = Nothing
+            form.txtFilePrice.Text = IO.Path.Combine(IO.Path.GetTempPath(), "Cennik price.xls")
+            IO.File.WriteAllText(form.txtFilePrice.Text, "Артикул;Цена")
+            Assert.True(Answer(AddressOf form.cmdFileCreate.PerformClick, answerError))
+            Assert.Equal("Формирование ценников", caption)
+            Assert.Equal(Cursors.Default, form.Cursor)
         End Using
-        Assert.Equal("Формирование ценников", caption)
-        Assert.Empty(IO.Directory.GetFileSystemEntries(Application.StartupPath & "\Ценники"))
     End Sub
 End Class
