@@ -22,7 +22,7 @@ Partial Public Class frmMain
     Friend WithEvents txtFilePrice As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
-    Friend WithEvents xxxx As System.Windows.Forms.GroupBox
+    Friend WithEvents grpColumns As System.Windows.Forms.GroupBox
     Friend WithEvents txtMaxCount As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label29 As System.Windows.Forms.Label
     Friend WithEvents Label22 As System.Windows.Forms.Label
@@ -75,7 +75,7 @@ Partial Public Class frmMain
         Me.txtFilePrice = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.DateTimePicker1 = New System.Windows.Forms.DateTimePicker
-        Me.xxxx = New System.Windows.Forms.GroupBox
+        Me.grpColumns = New System.Windows.Forms.GroupBox
         Me.txtCountry = New System.Windows.Forms.TextBox
         Me.Label2 = New System.Windows.Forms.Label
         Me.Label4 = New System.Windows.Forms.Label
@@ -120,7 +120,7 @@ Partial Public Class frmMain
         Me.Label7 = New System.Windows.Forms.Label
         Me.Label9 = New System.Windows.Forms.Label
         Me.Label10 = New System.Windows.Forms.Label
-        Me.xxxx.SuspendLayout()
+        Me.grpColumns.SuspendLayout()
         CType(Me.txtMaxCount, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txtStartCount, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -174,33 +174,33 @@ Partial Public Class frmMain
         Me.DateTimePicker1.TabIndex = 30
         Me.ttHelp.SetToolTip(Me.DateTimePicker1, "Дата печати ценника")
         '
-        'xxxx
+        'grpColumns
         '
-        Me.xxxx.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.grpColumns.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.xxxx.Controls.Add(Me.txtCountry)
-        Me.xxxx.Controls.Add(Me.Label2)
-        Me.xxxx.Controls.Add(Me.Label4)
-        Me.xxxx.Controls.Add(Me.txtProducer)
-        Me.xxxx.Controls.Add(Me.txtMaxCount)
-        Me.xxxx.Controls.Add(Me.Label29)
-        Me.xxxx.Controls.Add(Me.Label22)
-        Me.xxxx.Controls.Add(Me.txtNameProduct)
-        Me.xxxx.Controls.Add(Me.Label24)
-        Me.xxxx.Controls.Add(Me.txtId)
-        Me.xxxx.Controls.Add(Me.Label13)
-        Me.xxxx.Controls.Add(Me.txtComplete)
-        Me.xxxx.Controls.Add(Me.Label8)
-        Me.xxxx.Controls.Add(Me.txtPrice)
-        Me.xxxx.Controls.Add(Me.Label5)
-        Me.xxxx.Controls.Add(Me.txtStartCount)
-        Me.xxxx.Location = New System.Drawing.Point(8, 176)
-        Me.xxxx.Name = "xxxx"
-        Me.xxxx.Size = New System.Drawing.Size(336, 128)
-        Me.xxxx.TabIndex = 31
-        Me.xxxx.TabStop = False
-        Me.xxxx.Text = "Колонки в прайс-листе"
+        Me.grpColumns.Controls.Add(Me.txtCountry)
+        Me.grpColumns.Controls.Add(Me.Label2)
+        Me.grpColumns.Controls.Add(Me.Label4)
+        Me.grpColumns.Controls.Add(Me.txtProducer)
+        Me.grpColumns.Controls.Add(Me.txtMaxCount)
+        Me.grpColumns.Controls.Add(Me.Label29)
+        Me.grpColumns.Controls.Add(Me.Label22)
+        Me.grpColumns.Controls.Add(Me.txtNameProduct)
+        Me.grpColumns.Controls.Add(Me.Label24)
+        Me.grpColumns.Controls.Add(Me.txtId)
+        Me.grpColumns.Controls.Add(Me.Label13)
+        Me.grpColumns.Controls.Add(Me.txtComplete)
+        Me.grpColumns.Controls.Add(Me.Label8)
+        Me.grpColumns.Controls.Add(Me.txtPrice)
+        Me.grpColumns.Controls.Add(Me.Label5)
+        Me.grpColumns.Controls.Add(Me.txtStartCount)
+        Me.grpColumns.Location = New System.Drawing.Point(8, 176)
+        Me.grpColumns.Name = "grpColumns"
+        Me.grpColumns.Size = New System.Drawing.Size(336, 128)
+        Me.grpColumns.TabIndex = 31
+        Me.grpColumns.TabStop = False
+        Me.grpColumns.Text = "Колонки в прайс-листе"
         '
         'txtCountry
         '
@@ -564,7 +564,7 @@ Partial Public Class frmMain
         Me.Controls.Add(Me.txtName)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.cmdCancel)
-        Me.Controls.Add(Me.xxxx)
+        Me.Controls.Add(Me.grpColumns)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.DateTimePicker1)
         Me.Controls.Add(Me.lnkFilePrice)
@@ -576,8 +576,8 @@ Partial Public Class frmMain
         Me.Name = "frmMain"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Ценник"
-        Me.xxxx.ResumeLayout(False)
-        Me.xxxx.PerformLayout()
+        Me.grpColumns.ResumeLayout(False)
+        Me.grpColumns.PerformLayout()
         CType(Me.txtMaxCount, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtStartCount, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
