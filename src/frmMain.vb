@@ -130,16 +130,16 @@ Public Class frmMain
                 IO.Directory.CreateDirectory(path)
                 Dim fontName As String = txtFont.Text 'шрифт ценника
                 If fontName = "" Then fontName = "Comic Sans MS"
-                Dim i, j, rows, col, cow, all, LastCol, LastRow, Width2, StartCount, EndCount As Integer
-                'i - количество листов(файлов)
+                Dim pageCount, j, rows, col, tagsOnPage, all, ColPercent, LastRow, TableWidth, StartCount, EndCount As Integer
+                'pageCount - количество листов(файлов)
                 'j - строка
                 'rows - строк в таблице каркаса
                 'col - колонок в таблице каркаса
-                'cow - всего ценников на листе(в файле)
+                'tagsOnPage - всего ценников на листе(в файле)
                 'all - всего ценников в прайсе
-                'LastCol - процент ширины колонки
+                'ColPercent - процент ширины колонки
                 'LastRow - индекс последней строки
-                'Width2 - ширина таблицы, в которую вставляются ценники
+                'TableWidth - ширина таблицы, в которую вставляются ценники
                 'StartCount - читать прайс начиная со строки
                 'EndCount - заканчивая строкой 
                 col = CInt(txtCol.Text) 'сколько колонок таблице каркаса
@@ -147,10 +147,10 @@ Public Class frmMain
                 If col < 1 Then col = 1
                 rows = CInt(txtRows.Text) 'сколько строк в таблице каркаса
                 If rows < 1 Then rows = 1
-                cow = col * rows 'ценников на листе
+                tagsOnPage = col * rows 'ценников на листе
                 ' Integer percentage per grid column, e.g. col = 3 gives 33%.
-                LastCol = 100 \ col 'процент на колонку для таблицы
-                Width2 = txtWidth.Text 'ширина таблицы
+                ColPercent = 100 \ col 'процент на колонку для таблицы
+                TableWidth = txtWidth.Text 'ширина таблицы
                 StartCount = CInt(txtStartCount.Value) 'читать прайс-лист, начиная со строки 
                 EndCount = CInt(txtMaxCount.Value) 'до строки 
                 ' ActiveSheet is whichever sheet the workbook opens on, so only that sheet is read.
@@ -165,32 +165,32 @@ Public Class frmMain
                 EndCount = EndCount - 1
                 If StartCount = 0 Then StartCount = 1 'если стартовая строка - 0 , то ставим 1
                 all = EndCount - StartCount + 1 'всего ценников в прайсе
-                i = all \ cow 'количество листов(файлов)
-                ' Rounds the page count up. Example: all = 23 and cow = 10 give 3 pages.
-                If (all / cow) > i Then i = i + 1
+                pageCount = all \ tagsOnPage 'количество листов(файлов)
+                ' Rounds the page count up. Example: all = 23 and tagsOnPage = 10 give 3 pages.
+                If (all / tagsOnPage) > pageCount Then pageCount = pageCount + 1
                 ' Equals all - 1, or 0 when the start row lies past the last row. Padding cells also
                 ' step the bar, and ProgressBar stops at Maximum.
                 prgTest.Maximum = Math.Max(EndCount - StartCount, 0)
-                For page As Integer = 1 To i
+                For page As Integer = 1 To pageCount
                     ' The stop flag is checked per page, per row and per cell. A stopped page still
                     ' gets its closing tags and is closed.
                     If stopProc = True Then Exit For 'стоп после формирования файла
                     ' The last page only gets as many grid rows as its remaining tags need. Example: 3
                     ' tags left with col = 2 gives 2 rows.
-                    If page = i Then
-                        Dim lastCow As Integer = all - (page - 1) * cow 'на последнем листе, пересчитывем ценников
-                        rows = lastCow \ col 'строк на последнем листе
-                        If rows < lastCow / col Then rows = rows + 1
+                    If page = pageCount Then
+                        Dim tagsOnLastPage As Integer = all - (page - 1) * tagsOnPage 'на последнем листе, пересчитывем ценников
+                        rows = tagsOnLastPage \ col 'строк на последнем листе
+                        If rows < tagsOnLastPage / col Then rows = rows + 1
                     End If
-                    Dim str As String = path & "\" & page & ".htm" 'имя файла
-                    Dim strHtmlFile As IO.StreamWriter = IO.File.CreateText(str) 'файл
-                    With strHtmlFile
+                    Dim fileName As String = path & "\" & page & ".htm" 'имя файла
+                    Dim htmlFile As IO.StreamWriter = IO.File.CreateText(fileName) 'файл
+                    With htmlFile
                         .WriteLine("<html><head>")
                         .WriteLine("<meta http-equiv='Content-Type' content='text/html; charset=utf-8'>")
                         .WriteLine("<meta http-equiv='Content-Language' content='ru'>")
                         .WriteLine("<title>ЦЕННИКИ</title></head>")
                         .WriteLine("<body style='font-family: " & fontName & "; text-align: center'>")
-                        .WriteLine("<table border='1' width='" & Width2 & "' cellpadding='2' cellspacing='0' style='border-collapse: collapse; '>")
+                        .WriteLine("<table border='1' width='" & TableWidth & "' cellpadding='2' cellspacing='0' style='border-collapse: collapse; '>")
                         For j = 1 To rows
                             If stopProc = True Then Exit For 'прервать процесс
                             .WriteLine("<tr>")
@@ -201,7 +201,7 @@ Public Class frmMain
                                 ' count is never reset between pages. It is the running index of the
                                 ' tag across all pages and picks the spreadsheet row.
                                 count = count + 1
-                                .WriteLine("<td width='" & LastCol & "%'>")
+                                .WriteLine("<td width='" & ColPercent & "%'>")
                                 prgTest.PerformStep()
                                 ' Cells past the last tag on the final page are written empty to keep
                                 ' the grid rectangular.
@@ -218,43 +218,43 @@ Public Class frmMain
                                     ' the cell empty. The closing </td> below is still written, so the
                                     ' table stays well formed.
                                     Try
-                                        Dim digit As String = "" 'буква колонки
-                                        digit = ПолучитьБукву(txtId.Text)
+                                        Dim letter As String = "" 'буква колонки
+                                        letter = ПолучитьБукву(txtId.Text)
                                         ' A digit 1 to 26 is mapped to its column letter. Any other
                                         ' text is used as the column letter itself, and an empty field
                                         ' leaves the value blank.
-                                        If digit <> "" Then
-                                            If txtId.Text <> "" Then strId = objSheet.Range(digit & (count + StartCount)).Value 'если это номер
+                                        If letter <> "" Then
+                                            If txtId.Text <> "" Then strId = objSheet.Range(letter & (count + StartCount)).Value 'если это номер
                                         Else
                                             If txtId.Text <> "" Then strId = objSheet.Range(txtId.Text & (count + StartCount)).Value 'если это буква
                                         End If
-                                        digit = ПолучитьБукву(txtProducer.Text)
-                                        If digit <> "" Then
-                                            If txtProducer.Text <> "" Then strProducer = objSheet.Range(digit & (count + StartCount)).Value
+                                        letter = ПолучитьБукву(txtProducer.Text)
+                                        If letter <> "" Then
+                                            If txtProducer.Text <> "" Then strProducer = objSheet.Range(letter & (count + StartCount)).Value
                                         Else
                                             If txtProducer.Text <> "" Then strProducer = objSheet.Range(txtProducer.Text & (count + StartCount)).Value
                                         End If
-                                        digit = ПолучитьБукву(txtNameProduct.Text)
-                                        If digit <> "" Then
-                                            If txtNameProduct.Text <> "" Then strNameProduct = objSheet.Range(digit & (count + StartCount)).Value
+                                        letter = ПолучитьБукву(txtNameProduct.Text)
+                                        If letter <> "" Then
+                                            If txtNameProduct.Text <> "" Then strNameProduct = objSheet.Range(letter & (count + StartCount)).Value
                                         Else
                                             If txtNameProduct.Text <> "" Then strNameProduct = objSheet.Range(txtNameProduct.Text & (count + StartCount)).Value
                                         End If
-                                        digit = ПолучитьБукву(txtComplete.Text)
-                                        If digit <> "" Then
-                                            If txtComplete.Text <> "" Then strComplete = objSheet.Range(digit & (count + StartCount)).Value
+                                        letter = ПолучитьБукву(txtComplete.Text)
+                                        If letter <> "" Then
+                                            If txtComplete.Text <> "" Then strComplete = objSheet.Range(letter & (count + StartCount)).Value
                                         Else
                                             If txtComplete.Text <> "" Then strComplete = objSheet.Range(txtComplete.Text & (count + StartCount)).Value
                                         End If
-                                        digit = ПолучитьБукву(txtPrice.Text)
-                                        If digit <> "" Then
-                                            If txtPrice.Text <> "" Then strPrice = objSheet.Range(digit & (count + StartCount)).Value
+                                        letter = ПолучитьБукву(txtPrice.Text)
+                                        If letter <> "" Then
+                                            If txtPrice.Text <> "" Then strPrice = objSheet.Range(letter & (count + StartCount)).Value
                                         Else
                                             If txtPrice.Text <> "" Then strPrice = objSheet.Range(txtPrice.Text & (count + StartCount)).Value
                                         End If
-                                        digit = ПолучитьБукву(txtCountry.Text)
-                                        If digit <> "" Then
-                                            If txtCountry.Text <> "" Then strCountry = objSheet.Range(digit & (count + StartCount)).Value
+                                        letter = ПолучитьБукву(txtCountry.Text)
+                                        If letter <> "" Then
+                                            If txtCountry.Text <> "" Then strCountry = objSheet.Range(letter & (count + StartCount)).Value
                                         Else
                                             If txtCountry.Text <> "" Then strCountry = objSheet.Range(txtCountry.Text & (count + StartCount)).Value
                                         End If
@@ -401,9 +401,9 @@ Public Class frmMain
             If IO.File.Exists(path) Then
                 sr = IO.File.OpenText(path)
             Else 'если сохраненный файл не существует открываем шаблон по умолчанию
-                Dim path1 As String = Application.StartupPath & "\Шаблоны"
-                If IO.Directory.Exists(path1) = False Then IO.Directory.CreateDirectory(path1) 'если папка Шаблоны не существует создаем её
-                path = path1 & "\default.txt" 'открываем стандартный файл шаблона 
+                Dim templateFolder As String = Application.StartupPath & "\Шаблоны"
+                If IO.Directory.Exists(templateFolder) = False Then IO.Directory.CreateDirectory(templateFolder) 'если папка Шаблоны не существует создаем её
+                path = templateFolder & "\default.txt" 'открываем стандартный файл шаблона 
                 If IO.File.Exists(path) = False Then CreateTemplateFile(path)
                 txtTemplateFiles.Text = path
                 If IO.File.Exists(path) Then sr = IO.File.OpenText(path) Else txtTemplateFiles.Text = "" : isLoad = False : Exit Sub
