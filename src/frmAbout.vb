@@ -14,7 +14,7 @@ Public Class frmAbout
     Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Start invisible so the timer fades the form in.
         Opacity = 0
-        lblVer.Text = Application.ProductVersion.ToString
+        lblVer.Text = Application.ProductVersion
         Application.DoEvents()
         tmrOne.Enabled = True
     End Sub

@@ -122,7 +122,7 @@ Public Class frmMain
             cmdFileCreate.Enabled = False
             stopProc = False
             Try
-                d = DateTimePicker1.Value.ToLongDateString.ToString
+                d = DateTimePicker1.Value.ToLongDateString
                 path = Application.StartupPath & "\Ценники\" & d 'папка с ценниками
                 ' Each run wipes the folder for this date, so earlier tags printed for the same date
                 ' are lost.
@@ -182,8 +182,7 @@ Public Class frmMain
                         rows = tagsOnLastPage \ col 'строк на последнем листе
                         If rows < tagsOnLastPage / col Then rows = rows + 1
                     End If
-                    Dim fileName As String = path & "\" & page & ".htm" 'имя файла
-                    Dim htmlFile As IO.StreamWriter = IO.File.CreateText(fileName) 'файл
+                    Dim htmlFile As IO.StreamWriter = IO.File.CreateText(path & "\" & page & ".htm") 'файл
                     With htmlFile
                         .WriteLine("<html><head>")
                         .WriteLine("<meta http-equiv='Content-Type' content='text/html; charset=utf-8'>")
@@ -218,8 +217,7 @@ Public Class frmMain
                                     ' the cell empty. The closing </td> below is still written, so the
                                     ' table stays well formed.
                                     Try
-                                        Dim letter As String = "" 'буква колонки
-                                        letter = ПолучитьБукву(txtId.Text)
+                                        Dim letter As String = ПолучитьБукву(txtId.Text) 'буква колонки
                                         ' A digit 1 to 26 is mapped to its column letter. Any other
                                         ' text is used as the column letter itself, and an empty field
                                         ' leaves the value blank.
