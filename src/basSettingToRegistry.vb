@@ -5,10 +5,10 @@
 ''' </summary>
 Module basSettingToRegistry
 
-    Public Sub SaveFilePrice(ByVal FilePrices As String)
+    Public Sub SaveFilePrice(ByVal FilePrice As String)
         ' The key path is built from Application.ProductName, so renaming the product makes
         ' earlier saved values unreachable.
-        SaveSetting(Application.ProductName, "Setting", "FilePrice", FilePrices)
+        SaveSetting(Application.ProductName, "Setting", "FilePrice", FilePrice)
     End Sub
 
     Public Function GetFilePrice() As String
